@@ -78,8 +78,8 @@ Public Class PageTests
     <InlineData(OnMaturityScheme, "1463", True)>
     <InlineData(PeriodicScheme, "1461", False)>
     Public Sub PickingAProductSetsFixedDepositAndItsProfitShareWhichDecidesTheFrequency(ByVal scheme As String, ByVal profitShare As String, ByVal locked As Boolean)
-        Dim html As String = ServedPage.Post(ServedPage.Open(), Nothing, "uxFdAmount", "5000", "uxFdPeriod", "6", "uxFdInterestRate", "7", "uxCancel", "Cancel")
-        html = ServedPage.Post(html, "uxInterestCalculationMethod", "uxInterestCalculationMethod", scheme, "uxFdAmount", "5000")
+        Dim html As String = ServedPage.Post(ServedPage.Open(), "uxInterestCalculationMethod", "uxInterestCalculationMethod", scheme,
+                                             "uxFdAmount", "5000", "uxFdPeriod", "6", "uxFdInterestRate", "7")
 
         Assert.Equal("1351", Chosen(html, "uxAccountTypeCode"))
         Assert.Equal(profitShare, Chosen(html, "uxProfitSahre"))
