@@ -24,6 +24,15 @@ Partial Class fd_rd_recknor
         Dim SheduleId As String
         uxPanelRD.Visible = False
         uxPanel1.Visible = False
+        ' A form posted without the page's scripts may hold text that the conversions below cannot
+        ' take; the first of the entries' validators that failed is shown instead. The two lists'
+        ' validators are not asked: their "Please Select" converts.
+        For Each validator As IValidator In Page.Validators
+            If validator IsNot uxvReqInterestCalculationMethod AndAlso validator IsNot uxvPeriodUnit AndAlso Not validator.IsValid Then
+                MessageBox.Show(validator.ErrorMessage)
+                Exit Sub
+            End If
+        Next
         Dim FDAmount As Decimal
         Dim FDFromDate As Date
         Dim DsDetails As New DataSet
@@ -49,8 +58,8 @@ Partial Class fd_rd_recknor
             Dim BonusRate As Decimal = CDec(uxFdInterestRate.Text)
             MessageBox.Show("")
 
-            ' This runs after the conversions above, so text that cannot convert fails there
-            ' before any of these messages appear.
+            ' This runs after the conversions above; text that cannot convert was stopped before
+            ' them by the validators' messages.
             If Not ValidateLoanDetails() Then
                 Exit Sub
             End If
@@ -109,8 +118,8 @@ Partial Class fd_rd_recknor
                     ' The recurring result shows only column 0, as the maturity amount.
                     uxMaturityAmountlbl2.Text = Convert.ToDouble(Ds1.Tables(0).Rows(0)(0).ToString).ToString("#0.00")
 
-                    objClient.Close()
                 End If
+                objClient.Close()
 
             End If
 
@@ -142,6 +151,7 @@ Partial Class fd_rd_recknor
                                                     Integer.Parse(uxFrequency.SelectedValue), _
                                                     Integer.Parse(uxFrequency.SelectedValue))
                 End If
+                objSvc.Close()
 
                 ' A response with no tables ends the handler and leaves the schedule sections as
                 ' they were.

@@ -114,6 +114,7 @@ Public Class PageTests
     <Theory>
     <InlineData("0", "100", " Period should be greater than zero")>
     <InlineData("12", "100", "Interest Rate should be less than 100")>
+    <InlineData("", "8.5", "Please Enter FD Period")>
     Public Sub FinishShowsTheFirstFailingCheckAndFiguresNothing(ByVal period As String, ByVal rate As String, ByVal message As String)
         Dim html As String = Finish(Pick(OnMaturityScheme), period, rate)
 
