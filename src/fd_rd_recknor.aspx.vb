@@ -35,13 +35,12 @@ Partial Class fd_rd_recknor
         Next
         Dim FDAmount As Decimal
         Dim FDFromDate As Date
-        Dim DsDetails As New DataSet
         Dim objClient As New RequestClient()
-        DsDetails = objClient.GetDepositScheme(CStr(CInt(uxInterestCalculationMethod.SelectedValue)))
+        Dim DsDetails As DataSet = objClient.GetDepositScheme(uxInterestCalculationMethod.SelectedValue)
 
         If DsDetails.Tables(0).Rows.Count > 0 Then
 
-            SheduleId = CStr(DsDetails.Tables(0).Rows(0)("ProfitShareFrequency").ToString)
+            SheduleId = DsDetails.Tables(0).Rows(0)("ProfitShareFrequency").ToString()
         End If
 
 
@@ -110,10 +109,7 @@ Partial Class fd_rd_recknor
                 If Ds1.Tables(0).Rows.Count > 0 Then
                     uxPanelRD.Visible = True
 
-                    Dim uxFdFromDateChange As Date
-
-                    uxFdFromDateChange = CDate(uxFdFromDate.Text)
-                    Dim MoneyProjectionDate As Date = uxFdFromDateChange.AddDays(CDbl(uxFdPeriod.Text))
+                    Dim MoneyProjectionDate As Date = FDFromDate.AddDays(CDbl(uxFdPeriod.Text))
 
                     ' The recurring result shows only column 0, as the maturity amount.
                     uxMaturityAmountlbl2.Text = Convert.ToDouble(Ds1.Tables(0).Rows(0)(0).ToString).ToString("#0.00")
@@ -243,7 +239,7 @@ Partial Class fd_rd_recknor
         Dim ds As New DataSet()
         Try
             Dim objSvc As New RequestClient()
-            ds = objSvc.GetDepositScheme(CStr(0))
+            ds = objSvc.GetDepositScheme("0")
             If ds.Tables(0).Rows.Count > 0 Then
                 uxInterestCalculationMethod.DataSource = ds.Tables(0)
                 uxInterestCalculationMethod.DataTextField = "schemeName"
@@ -270,12 +266,11 @@ Partial Class fd_rd_recknor
             uxAccountTypeCode.SelectedValue = "1351" 'Fixed Deposit 
 
 
-            Dim DsDetails As New DataSet
-            DsDetails = New RequestClient().GetDepositScheme(uxInterestCalculationMethod.SelectedValue)
+            Dim DsDetails As DataSet = New RequestClient().GetDepositScheme(uxInterestCalculationMethod.SelectedValue)
 
             If DsDetails.Tables(0).Rows.Count > 0 Then
 
-                SheduleId = CStr(DsDetails.Tables(0).Rows(0)("ProfitShareFrequency").ToString)
+                SheduleId = DsDetails.Tables(0).Rows(0)("ProfitShareFrequency").ToString()
             End If
 
             uxProfitSahre.Enabled = True
