@@ -46,9 +46,8 @@ Partial Class fd_rd_recknor
 
         Try
             Dim AccountTypeCode As Integer
-            ' The same account type code 272 is sent to the payment schedule call below; keep the
-            ' two in step.
-            AccountTypeCode = "272"
+            ' The same account type code is sent to the payment schedule call below.
+            AccountTypeCode = 272
             FDAmount = CDec(uxFdAmount.Text)
             FDFromDate = CDate(uxFdFromDate.Text)
             Dim Period As Integer = CInt(uxFdPeriod.Text)
@@ -102,17 +101,17 @@ Partial Class fd_rd_recknor
                 objClient.Close()
             Else
 
-                Dim Ds1 As DataSet
-                Ds1 = objClient.GetRDRecknor(FDAmount, FDFromDate, Period, PeriodUnit, InterestRate, BonusRate, isCummulative)
+                Dim DsRD As DataSet
+                DsRD = objClient.GetRDRecknor(FDAmount, FDFromDate, Period, PeriodUnit, InterestRate, BonusRate, isCummulative)
 
 
-                If Ds1.Tables(0).Rows.Count > 0 Then
+                If DsRD.Tables(0).Rows.Count > 0 Then
                     uxPanelRD.Visible = True
 
                     Dim MoneyProjectionDate As Date = FDFromDate.AddDays(CDbl(uxFdPeriod.Text))
 
                     ' The recurring result shows only column 0, as the maturity amount.
-                    uxMaturityAmountlbl2.Text = Convert.ToDouble(Ds1.Tables(0).Rows(0)(0).ToString).ToString("#0.00")
+                    uxMaturityAmountlbl2.Text = Convert.ToDouble(DsRD.Tables(0).Rows(0)(0).ToString).ToString("#0.00")
 
                 End If
                 objClient.Close()
@@ -129,7 +128,7 @@ Partial Class fd_rd_recknor
                 ' Scheme 1463 always sends 241 for both frequencies, the value the scheme-change
                 ' handler locks into uxFrequency. Otherwise the selected frequency goes into both.
                 If uxProfitSahre.SelectedValue = "1463" Then
-                    ds = objSvc.GetFDPayMentSchedule(Integer.Parse("272"), _
+                    ds = objSvc.GetFDPayMentSchedule(AccountTypeCode, _
                                                      Integer.Parse(uxFdPeriodUnit.SelectedValue), _
                                                      IIf(String.IsNullOrEmpty(uxFdPeriod.Text), 0, Val(uxFdPeriod.Text)), _
                                                      IIf(String.IsNullOrEmpty(uxFdAmount.Text), 0, Val(uxFdAmount.Text)), _
@@ -138,7 +137,7 @@ Partial Class fd_rd_recknor
                                                      241, _
                                                      241)
                 Else
-                    ds = objSvc.GetFDPayMentSchedule(Integer.Parse("272"), _
+                    ds = objSvc.GetFDPayMentSchedule(AccountTypeCode, _
                                                     Integer.Parse(uxFdPeriodUnit.SelectedValue), _
                                                     IIf(String.IsNullOrEmpty(uxFdPeriod.Text), 0, Val(uxFdPeriod.Text)), _
                                                     IIf(String.IsNullOrEmpty(uxFdAmount.Text), 0, Val(uxFdAmount.Text)), _
