@@ -346,8 +346,6 @@ Partial Class fd_rd_recknor
         uxFdPeriod.Text = ""
         uxFdInterestRate.Text = ""
 
-        uxFdInterestRate.Text = ""
-
         fldpayschedule.Visible = False
     End Sub
     Private Sub clear()
@@ -361,7 +359,6 @@ Partial Class fd_rd_recknor
 
         uxFdAmount.Text = ""
         uxFdPeriod.Text = ""
-        uxFdInterestRate.Text = ""
         uxFdInterestRate.Text = ""
 
         fldpayschedule.Visible = False
