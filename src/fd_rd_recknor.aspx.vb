@@ -98,7 +98,6 @@ Partial Class fd_rd_recknor
                     uxInterestAmountlbl0.Text = Convert.ToDouble(DsFD.Tables(0).Rows(0)(0).ToString).ToString("#0.00")
                     uxMaturityAmountlbl0.Text = Convert.ToDouble(DsFD.Tables(0).Rows(0)(1).ToString).ToString("#0.00")
                 End If
-                objClient.Close()
             Else
 
                 Dim DsRD As DataSet
@@ -114,9 +113,9 @@ Partial Class fd_rd_recknor
                     uxMaturityAmountlbl2.Text = Convert.ToDouble(DsRD.Tables(0).Rows(0)(0).ToString).ToString("#0.00")
 
                 End If
-                objClient.Close()
 
             End If
+            objClient.Close()
 
             Dim ds As New DataSet()
             Try
